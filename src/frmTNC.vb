@@ -27,11 +27,10 @@ Public Class frmTNC
         ' If the range query fails, the result stays False and the checkbox remains hidden.
         If GetScrollRange(rtbTNC.Handle, 1, Min, Max) Then
             ScrollPos = GetScrollPos(rtbTNC.Handle, 1)
-            Dim s As Int16 = 98
+            Dim s As Integer = Max - rtbTNC.ClientSize.Height
             lblPos.Text = ScrollPos & " " & Min & " " & Max
-            ' Threshold is 98, or 400 when the range maximum is exactly 798; position 120 with
-            ' maximum 798 still returns False.
-            If Max = 798 Then s = 400
+            ' The end is reached when the position passes the range maximum less one page (the
+            ' box's height); text that needs no scrolling passes at once.
             If ScrollPos > s Then chk = True
         End If
         Return chk

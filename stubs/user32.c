@@ -36,20 +36,29 @@ static MonoObject *scroll_bar(intptr_t hWnd, int nBar)
     return bar;
 }
 
-static int property(MonoObject *bar, const char *name)
+/* The unboxed value of the scroll bar's property, or NULL. */
+static void *property_value(MonoObject *bar, const char *name)
 {
     MonoObject *exc = NULL;
     void *prop = mono_class_get_property_from_name(mono_object_get_class(bar), name);
     MonoObject *value = prop ? mono_property_get_value(prop, bar, NULL, &exc) : NULL;
-    return value && !exc ? *(int32_t *)mono_object_unbox(value) : 0;
+    return value && !exc ? mono_object_unbox(value) : NULL;
+}
+
+static int property(MonoObject *bar, const char *name)
+{
+    int32_t *value = property_value(bar, name);
+    return value ? *value : 0;
 }
 
 int32_t GetScrollRange(intptr_t hWnd, int32_t nBar, int32_t *lpMinPos, int32_t *lpMaxPos)
 {
     MonoObject *bar = scroll_bar(hWnd, nBar);
     if (!bar) return 0;
-    *lpMinPos = property(bar, "Minimum");
-    *lpMaxPos = property(bar, "Maximum");
+    /* As with user32, a scroll bar that is not shown has the range 0 to 0. */
+    uint8_t *shown = property_value(bar, "Visible");
+    *lpMinPos = shown && *shown ? property(bar, "Minimum") : 0;
+    *lpMaxPos = shown && *shown ? property(bar, "Maximum") : 0;
     return 1;
 }
 

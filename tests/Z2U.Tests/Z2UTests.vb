@@ -50,10 +50,15 @@ Public Class Z2UTests
     End Sub
 
     <Fact>
-    Sub ScrollGateShowsAgreeOnlyPastTheThreshold()
+    Sub ScrollGateShowsAgreeOnlyAtTheEnd()
         Using f As New frmTNC()
             f.Show()
             Assert.True(WaitFor(Function() f.rtbTNC.Text = sTNC AndAlso f.tmrScroll.Enabled))
+            Assert.False(f.chkSPos())
+            f.rtbTNC.Font = New Drawing.Font(f.rtbTNC.Font.FontFamily, 18)
+            f.rtbTNC.SelectionStart = f.rtbTNC.TextLength \ 2
+            f.rtbTNC.ScrollToCaret()
+            Application.DoEvents()
             Assert.False(f.chkSPos())
             f.rtbTNC.SelectionStart = f.rtbTNC.TextLength
             f.rtbTNC.ScrollToCaret()
@@ -65,6 +70,8 @@ Public Class Z2UTests
             Assert.True(WaitFor(Function() Not f.chkAgree.Visible))
             Assert.False(f.chkAgree.Checked)
             Assert.Equal("Exit", f.cmdExit.Text)
+            f.rtbTNC.Text = "Z2U"
+            Assert.True(WaitFor(Function() f.chkAgree.Visible))
         End Using
     End Sub
 
