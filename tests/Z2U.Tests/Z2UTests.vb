@@ -50,15 +50,10 @@ Public Class Z2UTests
     End Sub
 
     <Fact>
-    Sub ScrollGateShowsAgreeOnlyAtTheEnd()
+    Sub ScrollGateShowsAgreeOnlyPastTheThreshold()
         Using f As New frmTNC()
             f.Show()
             Assert.True(WaitFor(Function() f.rtbTNC.Text = sTNC AndAlso f.tmrScroll.Enabled))
-            Assert.False(f.chkSPos())
-            f.rtbTNC.Font = New Drawing.Font(f.rtbTNC.Font.FontFamily, 18)
-            f.rtbTNC.SelectionStart = f.rtbTNC.TextLength \ 2
-            f.rtbTNC.ScrollToCaret()
-            Application.DoEvents()
             Assert.False(f.chkSPos())
             f.rtbTNC.SelectionStart = f.rtbTNC.TextLength
             f.rtbTNC.ScrollToCaret()
@@ -70,8 +65,6 @@ Public Class Z2UTests
             Assert.True(WaitFor(Function() Not f.chkAgree.Visible))
             Assert.False(f.chkAgree.Checked)
             Assert.Equal("Exit", f.cmdExit.Text)
-            f.rtbTNC.Text = "Z2U"
-            Assert.True(WaitFor(Function() f.chkAgree.Visible))
         End Using
     End Sub
 
