@@ -1,6 +1,6 @@
 Public Class frmTNC
-    Public Const SBS_HORZ = 0
-    Public Const SBS_VERT = 1
+    Public Const SB_HORZ = 0
+    Public Const SB_VERT = 1
     Public Declare Function GetScrollRange Lib "user32.dll" (ByVal hWnd As IntPtr, ByVal nBar As Integer, ByRef lpMinPos As Integer, ByRef lpMaxPos As Integer) As Boolean
     Public Declare Function GetScrollPos Lib "user32.dll" (ByVal hWnd As Integer, ByVal nBar As Integer) As Integer
     Private Sub frmTNC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
