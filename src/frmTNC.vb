@@ -25,8 +25,8 @@ Public Class frmTNC
         Dim ScrollPos As Integer
         Dim chk As Boolean = False
         ' If the range query fails, the result stays False and the checkbox remains hidden.
-        If GetScrollRange(rtbTNC.Handle, 1, Min, Max) Then
-            ScrollPos = GetScrollPos(rtbTNC.Handle, 1)
+        If GetScrollRange(rtbTNC.Handle, SB_VERT, Min, Max) Then
+            ScrollPos = GetScrollPos(rtbTNC.Handle, SB_VERT)
             Dim s As Integer = Max - rtbTNC.ClientSize.Height
             lblPos.Text = ScrollPos & " " & Min & " " & Max
             ' The end is reached when the position passes the range maximum less one page (the
